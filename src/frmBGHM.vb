@@ -374,7 +374,7 @@ Inherits System.Windows.Forms.Form
             ' The path is rebuilt from CurDir() on every load, so images resolve against the
             ' process's current working directory at the time of the call, not a fixed folder.
             ' Image.FromFile keeps the file open for as long as the image object lives.
-            pctCity.Image = Image.FromFile(CurDir() & "\Data\BGHM\" & BGMarray(rndvalue, BGMsub1) & ".jpg")
+            pctCity.Image = Image.FromFile(CurDir() & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub1) & ".jpg")
 
         Catch ex As Exception
             ' On failure the message joins the fixed text, the current directory, the subfolder
@@ -392,7 +392,7 @@ Inherits System.Windows.Forms.Form
         Try
             ' Same pattern as the image above, but reads column 2 through BGMsub2 and shows the
             ' result in the second picture box.
-            pctStandard.Image = Image.FromFile(CurDir() & "\Data\BGHM\" & BGMarray(rndvalue, BGMsub2) & ".jpg")
+            pctStandard.Image = Image.FromFile(CurDir() & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub2) & ".jpg")
 
         Catch ex As Exception
             Msga = "There was an error with image file!"
@@ -413,7 +413,7 @@ Inherits System.Windows.Forms.Form
 
             ' A failure here shows fname, which already holds the assembled name because it was
             ' set on the line above before the load was attempted.
-            pctLetter.Image = Image.FromFile(CurDir() & "\Data\BGHM\" & fname & ".jpg")
+            pctLetter.Image = Image.FromFile(CurDir() & "/Data/BGHM/" & fname & ".jpg")
 
         Catch ex As Exception 'error condition
             Msga = "There was an error with image file!"
@@ -428,7 +428,7 @@ Inherits System.Windows.Forms.Form
             ' Column 3 may be empty. Any exception from this load is treated as "no duty mark"
             ' rather than reported, so a genuinely missing duty file is also silently shown as
             ' blank.
-            pctDuty.Image = Image.FromFile(CurDir() & "\Data\BGHM\" & BGMarray(rndvalue, BGMsub3) & ".jpg")
+            pctDuty.Image = Image.FromFile(CurDir() & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub3) & ".jpg")
 
         Catch ex As Exception
             'do nothing in this case since some marks do not have duty marks

@@ -119,7 +119,7 @@ Partial Public Class frmEDIN
         Try
             ' Image.FromFile keeps the file open for as long as the returned Image exists, so an
             ' image on screen cannot be replaced or deleted on disk until that Image is released.
-            pctCity.Image = Image.FromFile(CurDir() & "\Data\EDIN\" & EDIarray(rndvalue, EDIsub1) & ".jpg")
+            pctCity.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub1) & ".jpg")
         Catch ex As Exception
             ' On failure the message joins this text, the current directory, the folder and the
             ' column 1 name, with no space after the "!" and without the ".jpg" extension. The
@@ -134,7 +134,7 @@ Partial Public Class frmEDIN
         ' Standard image from column 2. In rows 0 to 53 that column is empty, so the path there
         ' has nothing between the folder and ".jpg".
         Try
-            pctStandard.Image = Image.FromFile(CurDir() & "\Data\EDIN\" & EDIarray(rndvalue, EDIsub2) & ".jpg")
+            pctStandard.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub2) & ".jpg")
         Catch ex As Exception
             ' A failure here is silent. The standard image from the previous draw is disposed and
             ' the box emptied, so an old standard mark never sits beside a new year's marks. The
@@ -152,7 +152,7 @@ Partial Public Class frmEDIN
             ' column 4. For row 148 this gives "EDI1852", and for row 84 it gives "EDI1789I". So
             ' each row needs its own letter file, even where rows share a letter in column 4.
             fname = "EDI" & EDIarray(rndvalue, 0)
-            pctLetter.Image = Image.FromFile(CurDir() & "\Data\EDIN\" & fname & ".jpg")
+            pctLetter.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & fname & ".jpg")
         Catch ex As Exception
             ' As with the town image, the failure is reported and the letter box keeps its
             ' previous image. fname still holds the name just tried, so the message shows which
@@ -168,7 +168,7 @@ Partial Public Class frmEDIN
         ' path has nothing before ".jpg", and if no such file loads, the catch below clears the
         ' box.
         Try
-            pctDuty.Image = Image.FromFile(CurDir() & "\Data\EDIN\" & EDIarray(rndvalue, EDIsub3) & ".jpg")
+            pctDuty.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub3) & ".jpg")
         Catch ex As Exception
             ' Same silent clearing as for the standard box: if the load fails, the previous duty
             ' image is disposed and the box left empty.
