@@ -463,7 +463,7 @@ Inherits System.Windows.Forms.Form
                 components.Dispose()
             End If
         End If
-        MyBase.Dispose(Me.Disposing)
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -626,9 +626,9 @@ Public Class frmLOND
 
     ''' <summary>
     ''' Repeats the designer's Dispose code, but reads the inherited Disposing property, which is
-    ''' True only while the form is already being disposed, and passes that value to the base
-    ''' Dispose(Boolean). If txtYear has focus when Home is clicked, focus leaves it first, so the
-    ''' pending answer is scored before this handler runs.
+    ''' True only while the form is already being disposed, and then closes the quiz. If txtYear
+    ''' has focus when Home is clicked, focus leaves it first, so the pending answer is scored
+    ''' before this handler runs.
     ''' </summary>
     Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHome.Click
         If Disposing Then
@@ -636,7 +636,7 @@ Public Class frmLOND
                 components.Dispose()
             End If
         End If
-        MyBase.Dispose(Disposing)
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -470,8 +470,8 @@ Public Class frmSHFD
     End Sub
 
     ''' <summary>
-    ''' Handles the Home button by disposing the components container and then calling the base
-    ''' Dispose, passing the form's own Disposing flag.
+    ''' Handles the Home button by disposing the components container when the form is already
+    ''' being disposed, and then closing the quiz.
     ''' </summary>
     Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHome.Click
         If Disposing Then
@@ -479,7 +479,7 @@ Public Class frmSHFD
                 components.Dispose()
             End If
         End If
-        MyBase.Dispose(Disposing)
+        Me.Close()
     End Sub
 
 #End Region

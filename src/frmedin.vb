@@ -528,8 +528,7 @@ Partial Public Class frmEDIN
 
     ''' <summary>
     ''' Me.Disposing is True only while the form is already being disposed. During an ordinary click
-    ''' it is False, so the inner branch is skipped and the handler goes straight to the base call
-    ''' below.
+    ''' it is False, so the inner branch is skipped and the handler goes straight to Close below.
     ''' </summary>
     Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHome.Click
         If Me.Disposing Then
@@ -537,10 +536,8 @@ Partial Public Class frmEDIN
                 components.Dispose()
             End If
         End If
-        ' Passes the current Disposing value, False on an ordinary click, to the base Form's
-        ' Dispose. Calling MyBase directly means the Dispose override in the designer part of this
-        ' class does not run.
-        MyBase.Dispose(Me.Disposing)
+        ' Closes the quiz, which disposes the form, so the home window is what is left.
+        Me.Close()
 
     End Sub
 
