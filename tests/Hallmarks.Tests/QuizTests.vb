@@ -1,0 +1,105 @@
+Imports System.IO
+Imports System.Text.RegularExpressions
+
+Public Class QuizTests
+    Implements IDisposable
+
+    Public Shared ReadOnly Quizzes As Func(Of Form)() = {
+        Function() New Hallmarks.frmBGHM, Function() New Hallmarks.frmEDIN,
+        Function() New Hallmarks.frmLOND, Function() New Hallmarks.frmSHFD}
+
+    Public Sub New()
+        Directory.SetCurrentDirectory(ExeDir)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.SetCurrentDirectory(ExeDir)
+        CloseAll()
+    End Sub
+
+    Private Shared Function Answer(ByVal f As Form, ByVal year As String) As String
+        Ctl(f, "txtYear").Text = year
+        f.ValidateChildren()
+        Return Ctl(f, "txtScore").Text
+    End Function
+
+    <Fact>
+    Public Sub EachQuizScoresAnswersAndDrawsAgain()
+        For Each make In Quizzes
+            Dim f As Form = Open(make)
+            Assert.Equal("What Year", Ctl(f, "txtYear").Text)
+            For Each box In {"pctCity", "pctLetter"}
+                Assert.NotNull(CType(Ctl(f, box), PictureBox).Image)
+            Next
+
+            Dim wrong As String = Answer(f, "0000")
+            Assert.Matches("^Incorrect \d{4}", wrong)
+            Dim right As Integer = CInt(Ctl(f, "txtRight").Text)
+            Dim wrongs As Integer = CInt(Ctl(f, "txtWrong").Text)
+            Dim shown As Integer = CInt(Ctl(f, "txtShown").Text)
+
+            Assert.Equal("Correct", Answer(f, wrong.Substring("Incorrect ".Length)))
+            Assert.Equal(CStr(right + 1), Ctl(f, "txtRight").Text)
+            Assert.Equal(CStr(wrongs), Ctl(f, "txtWrong").Text)
+            Assert.Equal(CStr(shown + 1), Ctl(f, "txtShown").Text)
+            Assert.Equal(CStr(CInt((right + 1) / (shown + 1) * 100)), Ctl(f, "txtPct").Text)
+
+            Dim letter As Image = CType(Ctl(f, "pctLetter"), PictureBox).Image
+            Assert.Empty(Messages(AddressOf CType(Ctl(f, "btnNext"), Button).PerformClick))
+            Assert.NotSame(letter, CType(Ctl(f, "pctLetter"), PictureBox).Image)
+            Assert.Equal("What Year", Ctl(f, "txtYear").Text)
+            Assert.Equal("", Ctl(f, "txtScore").Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ShowMarksOpensAChartViewerWhoseEveryRangeShowsItsChart()
+        For Each make In Quizzes
+            Dim f As Form = Open(make)
+            CType(Ctl(f, "btnShowMarks"), Button).PerformClick()
+            Dim chart As Form = Application.OpenForms.Cast(Of Form).Single(Function(o) o.GetType().Name = f.GetType().Name & "_marks")
+            Dim ranges As Menu.MenuItemCollection = chart.Menu.MenuItems(0).MenuItems
+            Assert.Equal("Select Range", chart.Menu.MenuItems(0).Text)
+            For Each range As MenuItem In ranges
+                Dim before As Image = CType(Ctl(chart, "PictureBox1"), PictureBox).Image
+                range.PerformClick()
+                Assert.NotNull(CType(Ctl(chart, "PictureBox1"), PictureBox).Image)
+                Assert.NotSame(before, CType(Ctl(chart, "PictureBox1"), PictureBox).Image)
+            Next
+            chart.Dispose()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub MissingPictureNamesTheFile()
+        Dim empty As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(empty)
+        Directory.SetCurrentDirectory(empty)
+        Dim letters As String() = {"BGHM\BGM", "EDIN\EDI", "LOND\LON", "SHFD\SHF"}
+        For i As Integer = 0 To 3
+            Dim make As Func(Of Form) = Quizzes(i), letter As String = letters(i)
+            Dim texts As List(Of String) = Messages(Sub() make())
+            Assert.Contains(texts, Function(t) Regex.IsMatch(t, "^There was an error with image file!" & Regex.Escape(empty & "\Data\" & letter) & "\d{4}"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub HomeClosesTheQuiz()
+        For Each make In Quizzes
+            Dim f As Form = Open(make)
+            CType(Ctl(f, "btnHome"), Button).PerformClick()
+            Application.DoEvents()
+            Assert.False(f.Visible)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub EachQuizNamesAHelpFileBesideTheExe()
+        For Each make In Quizzes
+            Dim f As Form = Open(make)
+            Dim help As HelpProvider = f.GetType().GetProperty("HelpProvider1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+            Assert.True(File.Exists(Path.Combine(ExeDir, help.HelpNamespace)), help.HelpNamespace)
+        Next
+    End Sub
+
+End Class
