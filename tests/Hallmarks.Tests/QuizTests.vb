@@ -58,9 +58,8 @@ Public Class QuizTests
             Dim f As Form = Open(make)
             CType(Ctl(f, "btnShowMarks"), Button).PerformClick()
             Dim chart As Form = Application.OpenForms.Cast(Of Form).Single(Function(o) o.GetType().Name = f.GetType().Name & "_marks")
-            Dim ranges As Menu.MenuItemCollection = chart.Menu.MenuItems(0).MenuItems
             Assert.Equal("Select Range", chart.Menu.MenuItems(0).Text)
-            For Each range As MenuItem In ranges
+            For Each range As MenuItem In chart.Menu.MenuItems(0).MenuItems
                 Dim before As Image = CType(Ctl(chart, "PictureBox1"), PictureBox).Image
                 range.PerformClick()
                 Assert.NotNull(CType(Ctl(chart, "PictureBox1"), PictureBox).Image)
@@ -81,6 +80,8 @@ Public Class QuizTests
             Dim texts As List(Of String) = Messages(Sub() make())
             Assert.Contains(texts, Function(t) Regex.IsMatch(t, "^There was an error with image file!" & Regex.Escape(empty & "\Data\" & letter) & "\d{4}"))
         Next
+        Directory.SetCurrentDirectory(ExeDir)
+        Directory.Delete(empty)
     End Sub
 
     <Fact>
