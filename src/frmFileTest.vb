@@ -32,9 +32,9 @@ Public Class frmFileTest
     Shared Quizcounter As Integer = 0
     ''' <summary>
     ''' The current row of SHFarray. ShowMarks takes its row only from this field and has no
-    ''' parameter, so the caller must set this field before each call. Only the constructor's loop
-    ''' changes it, counting up from 0. It is never reset, so because it is Shared, a later instance
-    ''' of the form starts from the value the previous one stopped at.
+    ''' parameter, so the caller must set this field before each call. Only the constructor changes
+    ''' it: it sets it to 0 before its loop and counts up from there, so every instance of the form
+    ''' walks all the rows.
     ''' </summary>
     Shared rndvalue As Integer = 0
     Shared quizright As Integer = 0
@@ -1551,18 +1551,18 @@ Public Class frmFileTest
         ' This is the last filled row, index 226 for 1999. The loop below stops after this index,
         ' so a new row added here needs both its index and the loop limit raised together.
         SHFarray(226, 4) = "Z"
-        ' Do … Loop While tests at the end, so the body always runs at least once. On the first
-        ' instance rndvalue starts at 0, and rows 0 to 226 are shown in turn, which is 227
+        ' Do … Loop While tests at the end, so the body always runs at least once. rndvalue starts
+        ' at 0 on every instance, and rows 0 to 226 are shown in turn, which is 227
         ' ShowMarks calls. When the form appears, the boxes hold the pictures of the last row
         ' whose loads succeeded. For row 226 pctDuty goes through the clearing branch.
+        rndvalue = 0
         Do
 
             ' ShowMarks reads rndvalue itself, so it must be called before the increment. Swapping
             ' the two lines would skip row 0 and run one call past row 226.
             ShowMarks()
-            ' When the loop ends, rndvalue is 227. Because it is Shared and never reset, a second
-            ' instance built in the same process would run the body once with row 227, which the
-            ' constructor never fills, and then stop.
+            ' When the loop ends, rndvalue is 227. A later instance sets it back to 0 before its own
+            ' loop.
             rndvalue = rndvalue + 1
         Loop While rndvalue <= 226
 

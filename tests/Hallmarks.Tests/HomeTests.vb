@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 Public Class HomeTests
     Implements IDisposable
@@ -9,9 +8,6 @@ Public Class HomeTests
 
     Public Sub New()
         Directory.SetCurrentDirectory(ExeDir)
-        ' frmFileTest walks its rows from a Shared index that it never resets; each test starts a
-        ' fresh walk from row 0, as the first File Test click of a run does.
-        GetType(Hallmarks.frmFileTest).GetField("rndvalue", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, 0)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -31,13 +27,16 @@ Public Class HomeTests
     End Sub
 
     <Fact>
-    Public Sub FileTestLoadsEveryInstalledSheffieldRow()
-        Dim f As Hallmarks.frmFileTest = Nothing
-        Assert.Empty(Messages(Sub() f = New Hallmarks.frmFileTest))
-        For Each box In {"pctCity", "pctStandard", "pctLetter"}
-            Assert.NotNull(CType(Ctl(f, box), PictureBox).Image)
+    Public Sub FileTestLoadsEveryInstalledSheffieldRowEachTimeItOpens()
+        ' Two File Test clicks in one run: the second walks all the rows again.
+        For Each time In {1, 2}
+            Dim f As Hallmarks.frmFileTest = Nothing
+            Assert.Empty(Messages(Sub() f = New Hallmarks.frmFileTest))
+            For Each box In {"pctCity", "pctStandard", "pctLetter"}
+                Assert.NotNull(CType(Ctl(f, box), PictureBox).Image)
+            Next
+            Assert.Null(CType(Ctl(f, "pctDuty"), PictureBox).Image)
         Next
-        Assert.Null(CType(Ctl(f, "pctDuty"), PictureBox).Image)
     End Sub
 
     <Fact>
