@@ -469,10 +469,11 @@ Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' Runs after txtYear passes validation, which happens when focus leaves the box. The answer is
     ''' an exact string comparison with column 0, so leading or trailing spaces or any other text
-    ''' count as wrong. Every Validated event scores one answer, so leaving the box a second time
-    ''' before pressing Next scores the same question again and adds to the totals.
+    ''' count as wrong. Each question is scored once: while txtScore shows its verdict, leaving the
+    ''' box again before pressing Next changes nothing.
     ''' </summary>
     Private Sub txtYear_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtYear.Validated
+        If Me.txtScore.Text <> "" Then Exit Sub
         ' make sure that entry is valid.... just testing right now
 
         If Me.txtYear.Text = BGMarray(rndvalue, 0) Then

@@ -643,10 +643,11 @@ Public Class frmLOND
     ''' Scores the typed year against the row on screen. Validated is raised after txtYear loses
     ''' focus and passes validation. Clicking btnNext while txtYear has focus therefore scores the
     ''' answer before the click handler runs, which is why btnNext can call ShowMarks and change
-    ''' rndvalue without affecting this comparison. The handler runs on every such focus change, so
-    ''' leaving txtYear again scores the same marks again.
+    ''' rndvalue without affecting this comparison. The handler runs on every such focus change, but
+    ''' scores each set of marks once: while txtScore shows its verdict, it returns at once.
     ''' </summary>
     Private Sub txtYear_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtYear.Validated
+        If txtScore.Text <> "" Then Exit Sub
 
 
         ' Plain string equality, so only the exact characters match. For row 108, "1784" is

@@ -544,10 +544,11 @@ Partial Public Class frmEDIN
     ''' <summary>
     ''' Scores the typed year each time focus leaves txtYear and validation passes, for example on a
     ''' tab or a click on Next. Validated runs before Next's Click handler, so the answer is checked
-    ''' against the marks still on screen before Next draws new ones. Every time focus leaves the
-    ''' box counts as a new answer, even for the same marks.
+    ''' against the marks still on screen before Next draws new ones. Each set of marks is scored
+    ''' once: while txtScore shows its verdict, leaving the box again changes nothing.
     ''' </summary>
     Private Sub txtYear_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtYear.Validated
+        If txtScore.Text <> "" Then Exit Sub
 
         ' Plain text comparison with column 0. "1852" matches row 148, but " 1852" or "1852 " does
         ' not. If the "What Year" prompt is still in the box, it never equals a year, so it is

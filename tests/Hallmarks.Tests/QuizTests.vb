@@ -23,8 +23,19 @@ Public Class QuizTests
         Return Ctl(f, "txtScore").Text
     End Function
 
+    ''' <summary>The year of the row on screen, read from the quiz's own table.</summary>
+    Private Shared Function Year(ByVal f As Form) As String
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static
+        Dim table As String(,) = f.GetType().GetFields(flags).Single(Function(x) x.Name.EndsWith("array") AndAlso x.Name <> "Quizarray").GetValue(Nothing)
+        Return table(CInt(f.GetType().GetField("rndvalue", flags).GetValue(Nothing)), 0)
+    End Function
+
+    Private Shared Function Totals(ByVal f As Form) As String()
+        Return {"txtRight", "txtWrong", "txtShown", "txtPct"}.Select(Function(n) Ctl(f, n).Text).ToArray()
+    End Function
+
     <Fact>
-    Public Sub EachQuizScoresAnswersAndDrawsAgain()
+    Public Sub EachQuizScoresEachDrawOnceAndDrawsAgain()
         For Each make In Quizzes
             Dim f As Form = Open(make)
             Assert.Equal("What Year", Ctl(f, "txtYear").Text)
@@ -33,22 +44,21 @@ Public Class QuizTests
             Next
 
             Dim wrong As String = Answer(f, "0000")
-            Assert.Matches("^Incorrect \d{4}", wrong)
-            Dim right As Integer = CInt(Ctl(f, "txtRight").Text)
-            Dim wrongs As Integer = CInt(Ctl(f, "txtWrong").Text)
-            Dim shown As Integer = CInt(Ctl(f, "txtShown").Text)
-
-            Assert.Equal("Correct", Answer(f, wrong.Substring("Incorrect ".Length)))
-            Assert.Equal(CStr(right + 1), Ctl(f, "txtRight").Text)
-            Assert.Equal(CStr(wrongs), Ctl(f, "txtWrong").Text)
-            Assert.Equal(CStr(shown + 1), Ctl(f, "txtShown").Text)
-            Assert.Equal(CStr(CInt((right + 1) / (shown + 1) * 100)), Ctl(f, "txtPct").Text)
+            Assert.Equal("Incorrect " & Year(f), wrong)
+            Dim before As String() = Totals(f)
+            Dim right As Integer = CInt(before(0)), wrongs As Integer = CInt(before(1)), shown As Integer = CInt(before(2))
+            ' Leaving the box again before Next, even with the right year, scores nothing more.
+            Assert.Equal(wrong, Answer(f, Year(f)))
+            Assert.Equal(before, Totals(f))
 
             Dim letter As Image = CType(Ctl(f, "pctLetter"), PictureBox).Image
             Assert.Empty(Messages(AddressOf CType(Ctl(f, "btnNext"), Button).PerformClick))
             Assert.NotSame(letter, CType(Ctl(f, "pctLetter"), PictureBox).Image)
             Assert.Equal("What Year", Ctl(f, "txtYear").Text)
             Assert.Equal("", Ctl(f, "txtScore").Text)
+
+            Assert.Equal("Correct", Answer(f, Year(f)))
+            Assert.Equal({CStr(right + 1), CStr(wrongs), CStr(shown + 1), CStr(CInt((right + 1) / (shown + 1) * 100))}, Totals(f))
         Next
     End Sub
 
