@@ -358,8 +358,8 @@ Inherits System.Windows.Forms.Form
     'get another random number and show marks
 
     Public Function ShowMarks()
-        ' Picks a random row and loads its four images from the Data\BGHM folder under the current
-        ' directory. Each load sits in its own Try, so one missing file does not stop the others.
+        ' Picks a random row and loads its four images from the Data\BGHM folder beside the
+        ' program. Each load sits in its own Try, so one missing file does not stop the others.
         ' Randomize with no argument reseeds Rnd from the system timer on every call. The Function
         ' declares no return type and has no Return, so it yields Nothing, and both callers ignore
         ' the result.
@@ -371,17 +371,17 @@ Inherits System.Windows.Forms.Form
 
         'get county crest or insignia image
         Try
-            ' The path is rebuilt from CurDir() on every load, so images resolve against the
-            ' process's current working directory at the time of the call, not a fixed folder.
+            ' The path starts from the application's base directory, the folder of the program
+            ' file, so images resolve there whatever the process's current directory is.
             ' Image.FromFile keeps the file open for as long as the image object lives.
-            pctCity.Image = Image.FromFile(CurDir() & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub1) & ".jpg")
+            pctCity.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub1) & ".jpg")
 
         Catch ex As Exception
-            ' On failure the message joins the fixed text, the current directory, the subfolder
+            ' On failure the message joins the fixed text, the program folder, the subfolder
             ' and the stem, without the .jpg extension, and shows it in a modal box. The remaining
             ' images are still attempted after the user dismisses it.
             Msga = "File Error!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\BGHM\"
             Msgd = BGMarray(rndvalue, BGMsub1)
             Msg = Msga & Msgb & Msgc & Msgd
@@ -392,11 +392,11 @@ Inherits System.Windows.Forms.Form
         Try
             ' Same pattern as the image above, but reads column 2 through BGMsub2 and shows the
             ' result in the second picture box.
-            pctStandard.Image = Image.FromFile(CurDir() & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub2) & ".jpg")
+            pctStandard.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub2) & ".jpg")
 
         Catch ex As Exception
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\BGHM\"
             Msgd = BGMarray(rndvalue, BGMsub2)
             Msg = Msga & Msgb & Msgc & Msgd
@@ -413,11 +413,11 @@ Inherits System.Windows.Forms.Form
 
             ' A failure here shows fname, which already holds the assembled name because it was
             ' set on the line above before the load was attempted.
-            pctLetter.Image = Image.FromFile(CurDir() & "/Data/BGHM/" & fname & ".jpg")
+            pctLetter.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/" & fname & ".jpg")
 
         Catch ex As Exception 'error condition
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\BGHM\"
             Msg = Msga & Msgb & Msgc & fname
             MsgBox(Msg, 0, "error")
@@ -428,7 +428,7 @@ Inherits System.Windows.Forms.Form
             ' Column 3 may be empty. Any exception from this load is treated as "no duty mark"
             ' rather than reported, so a genuinely missing duty file is also silently shown as
             ' blank.
-            pctDuty.Image = Image.FromFile(CurDir() & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub3) & ".jpg")
+            pctDuty.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub3) & ".jpg")
 
         Catch ex As Exception
             'do nothing in this case since some marks do not have duty marks

@@ -27,10 +27,10 @@ Public Class frmBGHM_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        ' CurDir() is the process's current directory, not the program's folder. Started from
-        ' C:\Apps, this reads C:\Apps\Data\BGHM\1773to1797.jpg. A missing or unreadable file
-        ' raises an exception that nothing here catches.
-        Me.PictureBox1.Image = System.Drawing.Image.FromFile(CurDir() & "/Data/BGHM/1773to1797.jpg")
+        ' The base directory is the program's folder, whatever the current directory is.
+        ' Installed in C:\Apps, this reads C:\Apps\Data\BGHM\1773to1797.jpg. A missing or
+        ' unreadable file raises an exception that nothing here catches.
+        Me.PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/1773to1797.jpg")
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
@@ -40,7 +40,7 @@ Public Class frmBGHM_marks
         End If
         ' The file name is the menu text with the dash replaced by "to", so "1798-1823" maps to
         ' 1798to1823.jpg.
-        Me.PictureBox1.Image = System.Drawing.Image.FromFile(CurDir() & "/Data/BGHM/1798to1823.jpg")
+        Me.PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/1798to1823.jpg")
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
@@ -52,7 +52,7 @@ Public Class frmBGHM_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        Me.PictureBox1.Image = System.Drawing.Image.FromFile(CurDir() & "/Data/BGHM/1824to1848.jpg")
+        Me.PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/1824to1848.jpg")
     End Sub
 
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
@@ -60,7 +60,7 @@ Public Class frmBGHM_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        Me.PictureBox1.Image = System.Drawing.Image.FromFile(CurDir() & "/Data/BGHM/1849to1874.jpg")
+        Me.PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/1849to1874.jpg")
     End Sub
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
@@ -68,7 +68,7 @@ Public Class frmBGHM_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        Me.PictureBox1.Image = System.Drawing.Image.FromFile(CurDir() & "/Data/BGHM/1875to1899.jpg")
+        Me.PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/1875to1899.jpg")
     End Sub
 
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
@@ -76,7 +76,7 @@ Public Class frmBGHM_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        Me.PictureBox1.Image = System.Drawing.Image.FromFile(CurDir() & "/Data/BGHM/1900to1924.jpg")
+        Me.PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/1900to1924.jpg")
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
@@ -84,7 +84,7 @@ Public Class frmBGHM_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        Me.PictureBox1.Image = System.Drawing.Image.FromFile(CurDir() & "/Data/BGHM/1925to1949.jpg")
+        Me.PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/1925to1949.jpg")
     End Sub
 
     Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
@@ -92,7 +92,7 @@ Public Class frmBGHM_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        Me.PictureBox1.Image = System.Drawing.Image.FromFile(CurDir() & "/Data/BGHM/1950to1974.jpg")
+        Me.PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/1950to1974.jpg")
     End Sub
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
@@ -102,7 +102,7 @@ Public Class frmBGHM_marks
         End If
         ' This is the last period. As with the others, choosing the same item again disposes the
         ' current image and reloads the same file.
-        Me.PictureBox1.Image = System.Drawing.Image.FromFile(CurDir() & "/Data/BGHM/1975to1999.jpg")
+        Me.PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/1975to1999.jpg")
     End Sub
 
 End Class

@@ -3,8 +3,8 @@ Option Explicit On
 
 Imports System.Drawing.Imaging
 ''' <summary>
-''' Shows one scanned date-letter chart at a time, loaded from JPEGs under Data\EDIN in the current
-''' working directory. The designer part builds a "Select Range" menu of twelve year spans and an
+''' Shows one scanned date-letter chart at a time, loaded from JPEGs under Data\EDIN in the
+''' program's folder. The designer part builds a "Select Range" menu of twelve year spans and an
 ''' auto-sizing picture box on a scrolling form, so a chart larger than the window can be scrolled.
 ''' Each span's Click handler releases the chart already shown, then loads the file named after that
 ''' span. The picture box is the only shared state, and it holds either a live image or Nothing.
@@ -38,10 +38,10 @@ Public Class frmEDIN_marks
             ' would try to paint.
             PictureBox1.Image = Nothing
         End If
-        ' CurDir() is the working directory, not the program folder, so launching from elsewhere
-        ' misses the file, and the exception is not caught here. For example, the path becomes
-        ' <working dir>\Data\EDIN\1705to1729.jpg.
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1705to1729" & ".jpg")
+        ' The base directory is the program folder, not the working directory, so launching
+        ' from elsewhere still finds the file; a missing file raises an exception that is not
+        ' caught here. For example, the path becomes <program folder>\Data\EDIN\1705to1729.jpg.
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1705to1729" & ".jpg")
 
     End Sub
 
@@ -50,7 +50,7 @@ Public Class frmEDIN_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1730to1754" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1730to1754" & ".jpg")
     End Sub
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
@@ -58,7 +58,7 @@ Public Class frmEDIN_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1755to1779" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1755to1779" & ".jpg")
 
     End Sub
 
@@ -67,7 +67,7 @@ Public Class frmEDIN_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1780to1805" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1780to1805" & ".jpg")
     End Sub
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
@@ -75,7 +75,7 @@ Public Class frmEDIN_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1806to1831" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1806to1831" & ".jpg")
     End Sub
 
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
@@ -83,7 +83,7 @@ Public Class frmEDIN_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1832to1856" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1832to1856" & ".jpg")
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
@@ -91,7 +91,7 @@ Public Class frmEDIN_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1857to1881" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1857to1881" & ".jpg")
     End Sub
 
     Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
@@ -99,7 +99,7 @@ Public Class frmEDIN_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1882to1905" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1882to1905" & ".jpg")
     End Sub
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
@@ -107,7 +107,7 @@ Public Class frmEDIN_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1906to1930" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1906to1930" & ".jpg")
     End Sub
 
     Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
@@ -115,7 +115,7 @@ Public Class frmEDIN_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1931to1955" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1931to1955" & ".jpg")
     End Sub
 
     Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
@@ -125,7 +125,7 @@ Public Class frmEDIN_marks
         End If
         ' This span covers 19 years rather than about 25, and the file name uses the same years as
         ' its menu text.
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1956to1974" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1956to1974" & ".jpg")
     End Sub
 
     Private Sub MenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
@@ -135,6 +135,6 @@ Public Class frmEDIN_marks
         End If
         ' A later span needs its own MenuItem in the designer's AddRange list plus a handler like
         ' this one.
-        PictureBox1.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & "1975to1999" & ".jpg")
+        PictureBox1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & "1975to1999" & ".jpg")
     End Sub
 End Class

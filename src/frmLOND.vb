@@ -107,18 +107,17 @@ Public Class frmLOND
         ' Rnd() = 0 gives row 1, the 1679 row.
         rndvalue = Int((323 * Rnd()) + 1)
         Try
-            ' Town mark path: the current working directory, then \Data\LOND\, then the column 1
-            ' name, then .jpg. For row 162 that is ...\Data\LOND\LONC1838.jpg. CurDir() returns
-            ' the process's working directory at the moment of the call, which can differ from the
-            ' folder holding the executable.
-            pctCity.Image = Image.FromFile(CurDir() & "/Data/LOND/" & LONarray(rndvalue, LONsub1) & ".jpg")
+            ' Town mark path: the folder holding the executable, then \Data\LOND\, then the
+            ' column 1 name, then .jpg. For row 162 that is ...\Data\LOND\LONC1838.jpg, whatever
+            ' the process's working directory is.
+            pctCity.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/LOND/" & LONarray(rndvalue, LONsub1) & ".jpg")
         Catch ex As Exception
             ' When the load throws, pctCity is not assigned and keeps whatever image it held from
-            ' the previous draw. The message joins the fixed text, the working directory, the
+            ' the previous draw. The message joins the fixed text, the program folder, the
             ' folder and the base name without its .jpg extension, so the user can see which name
             ' failed.
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\LOND\"
             Msgd = LONarray(rndvalue, LONsub1)
             Msg = Msga & Msgb & Msgc & Msgd
@@ -129,12 +128,12 @@ Public Class frmLOND
             ' Standard mark from column 2, built the same way. Row 44 loads LONS1721.jpg while its
             ' town mark is LONC1720, because columns 1 and 2 switch to new names in different
             ' rows.
-            pctStandard.Image = Image.FromFile(CurDir() & "/Data/LOND/" & LONarray(rndvalue, LONsub2) & ".jpg")
+            pctStandard.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/LOND/" & LONarray(rndvalue, LONsub2) & ".jpg")
         Catch ex As Exception
             ' Same report as for the town mark, naming the column 2 base name; pctStandard keeps
             ' its earlier image on failure.
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\LOND\"
             Msgd = LONarray(rndvalue, LONsub2)
             Msg = Msga & Msgb & Msgc & Msgd
@@ -148,12 +147,12 @@ Public Class frmLOND
             ' which share files. Rows 62 and 63 share year 1739 and letter D, so both load
             ' LON1739D.
             fname = "LON" & LONarray(rndvalue, 0) & LONarray(rndvalue, LONsub4)
-            pctLetter.Image = Image.FromFile(CurDir() & "/Data/LOND/" & fname & ".jpg")
+            pctLetter.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/LOND/" & fname & ".jpg")
         Catch ex As Exception
             ' fname is set inside the Try before the load, so it still holds the attempted name
             ' when Image.FromFile throws.
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\LOND\"
             Msg = Msga & Msgb & Msgc & fname
             MsgBox(Msg, , "error")
@@ -163,7 +162,7 @@ Public Class frmLOND
             ' Duty mark from column 3. Rows 0 to 19 and 215 to 323 have an empty column 3, so
             ' their path ends in \Data\LOND\.jpg. Rows 20 to 107 name NODUTY. Rows 108 to 214 name
             ' LOND1784, LOND1786, LOND1822, LOND1834 or LOND1838.
-            pctDuty.Image = Image.FromFile(CurDir() & "/Data/LOND/" & LONarray(rndvalue, LONsub3) & ".jpg")
+            pctDuty.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/LOND/" & LONarray(rndvalue, LONsub3) & ".jpg")
         Catch ex As Exception
             ' Unlike the other three marks, a failed duty load shows no message. The old image is
             ' disposed, releasing the file Image.FromFile held open, and the box is emptied. A row

@@ -91,7 +91,7 @@ Public Class frmSHFD
 
     ''' <summary>
     ''' Picks a random row and loads its four mark pictures from the Data\SHFD folder under the
-    ''' current directory. It declares no return type and returns nothing useful; both callers, the
+    ''' program's folder. It declares no return type and returns nothing useful; both callers, the
     ''' constructor and btnNext_Click, ignore the result. Each picture loads in its own Try, so one
     ''' missing file does not stop the others from loading.
     ''' </summary>
@@ -108,16 +108,16 @@ Public Class frmSHFD
         'CityMark
         Try
             ' Image.FromFile comes from the Imports of System.Drawing.Image. The path is built
-            ' from CurDir(), so it depends on the process working directory rather than on where
-            ' the program file is. For the 1887 row the name is SHFC1834, giving
+            ' from the base directory, the folder of the program file, whatever the process's
+            ' working directory is. For the 1887 row the name is SHFC1834, giving
             ' "\Data\SHFD\SHFC1834.jpg".
-            pctCity.Image = FromFile(CurDir() & "/Data/SHFD/" & SHFarray(rndvalue, SHFsub1) & ".jpg")
+            pctCity.Image = FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/" & SHFarray(rndvalue, SHFsub1) & ".jpg")
         Catch ex As Exception
-            ' The error text is the message, the current directory, the folder and the base name
+            ' The error text is the message, the program folder, the folder and the base name
             ' joined end to end, without ".jpg". It is shown in a box titled "error", and then the
             ' method carries on with the next picture.
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\SHFD\"
             Msgd = SHFarray(rndvalue, SHFsub1)
             Msg = Msga & Msgb & Msgc & Msgd
@@ -128,10 +128,10 @@ Public Class frmSHFD
         Try
             ' Same load as the city picture, but it reads column 2 of the chosen row and puts the
             ' image in pctStandard.
-            pctStandard.Image = FromFile(CurDir() & "/Data/SHFD/" & SHFarray(rndvalue, SHFsub2) & ".jpg")
+            pctStandard.Image = FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/" & SHFarray(rndvalue, SHFsub2) & ".jpg")
         Catch ex As Exception
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\SHFD\"
             Msgd = SHFarray(rndvalue, SHFsub2)
             Msg = Msga & Msgb & Msgc & Msgd
@@ -144,10 +144,10 @@ Public Class frmSHFD
             ' The letter image name is built from the year rather than taken from column 4. For
             ' example, row 114 has the year "1887", so the file is "SHF1887.jpg".
             fname = "SHF" & SHFarray(rndvalue, 0)
-            pctLetter.Image = FromFile(CurDir() & "/Data/SHFD/" & fname & ".jpg")
+            pctLetter.Image = FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/" & fname & ".jpg")
         Catch ex As Exception
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\SHFD\"
 
             ' The reported name is fname, which is already set before the load that threw, so the
@@ -161,7 +161,7 @@ Public Class frmSHFD
         Try
             ' Duty picture from column 3. Rows from 1891 on have an empty entry, so the path is
             ' only the folder followed by ".jpg".
-            pctDuty.Image = FromFile(CurDir() & "/Data/SHFD/" & SHFarray(rndvalue, SHFsub3) & ".jpg")
+            pctDuty.Image = FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/" & SHFarray(rndvalue, SHFsub3) & ".jpg")
         Catch ex As Exception
             ' On a failed load, any duty picture left over from the previous question is disposed
             ' and cleared so that it is not shown with the new marks. Unlike the other three

@@ -18,10 +18,10 @@ Public Class frmSHFD_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        ' The path is built from the process's current directory, not the program's own folder. A
+        ' The path is built from the program's own folder, not the process's current directory. A
         ' missing file throws FileNotFoundException and an unreadable one OutOfMemoryException,
         ' and neither is caught here.
-        PictureBox1.Image = System.Drawing.Image.FromFile(vb.CurDir() & "/Data/SHFD/1773to1823.jpg")
+        PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/1773to1823.jpg")
     End Sub
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
@@ -29,7 +29,7 @@ Public Class frmSHFD_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = System.Drawing.Image.FromFile(vb.CurDir() & "/Data/SHFD/1824to1843.jpg")
+        PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/1824to1843.jpg")
     End Sub
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
@@ -37,7 +37,7 @@ Public Class frmSHFD_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = System.Drawing.Image.FromFile(vb.CurDir() & "/Data/SHFD/1844to1867.jpg")
+        PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/1844to1867.jpg")
     End Sub
 
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
@@ -45,7 +45,7 @@ Public Class frmSHFD_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = System.Drawing.Image.FromFile(vb.CurDir() & "/Data/SHFD/1868to1892.jpg")
+        PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/1868to1892.jpg")
     End Sub
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
@@ -53,7 +53,7 @@ Public Class frmSHFD_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = System.Drawing.Image.FromFile(vb.CurDir() & "/Data/SHFD/1893to1917.jpg")
+        PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/1893to1917.jpg")
     End Sub
 
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
@@ -61,7 +61,7 @@ Public Class frmSHFD_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = System.Drawing.Image.FromFile(vb.CurDir() & "/Data/SHFD/1918to1942.jpg")
+        PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/1918to1942.jpg")
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
@@ -69,7 +69,7 @@ Public Class frmSHFD_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = System.Drawing.Image.FromFile(vb.CurDir() & "/Data/SHFD/1943to1967.jpg")
+        PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/1943to1967.jpg")
     End Sub
 
     ''' <summary>
@@ -81,7 +81,7 @@ Public Class frmSHFD_marks
             PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
         End If
-        PictureBox1.Image = System.Drawing.Image.FromFile(vb.CurDir() & "/Data/SHFD/1968to1999.jpg")
+        PictureBox1.Image = System.Drawing.Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/1968to1999.jpg")
     End Sub
 
 End Class

@@ -97,7 +97,7 @@ Partial Public Class frmEDIN
     Shared rightwrong As String
     ''' <summary>
     ''' Draws one random row and loads its four mark images from the Data\EDIN folder under the
-    ''' process's current directory. Each image is loaded in its own Try, so a failure affects only
+    ''' program's folder. Each image is loaded in its own Try, so a failure affects only
     ''' that one box. The town and letter boxes report a failure in a message box and keep the image
     ''' they showed before. The standard and duty boxes report nothing and are emptied instead. No
     ''' return value is ever set.
@@ -113,19 +113,19 @@ Partial Public Class frmEDIN
         rndvalue = Int((295) * Rnd() + 1)
    
 
-        ' Town image: the file name is column 1 followed by ".jpg". The path starts from CurDir(),
-        ' so it depends on the working directory at the moment of the call, not on where the
-        ' program file lives.
+        ' Town image: the file name is column 1 followed by ".jpg". The path starts from
+        ' the base directory, so it depends on where the program file lives, not on the
+        ' working directory.
         Try
             ' Image.FromFile keeps the file open for as long as the returned Image exists, so an
             ' image on screen cannot be replaced or deleted on disk until that Image is released.
-            pctCity.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub1) & ".jpg")
+            pctCity.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub1) & ".jpg")
         Catch ex As Exception
-            ' On failure the message joins this text, the current directory, the folder and the
+            ' On failure the message joins this text, the program folder, the folder and the
             ' column 1 name, with no space after the "!" and without the ".jpg" extension. The
             ' town box is not touched, so it keeps whatever image it held before this call.
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\EDIN\"
             Msgd = EDIarray(rndvalue, EDIsub1)
             Msg = Msga + Msgb + Msgc + Msgd
@@ -134,7 +134,7 @@ Partial Public Class frmEDIN
         ' Standard image from column 2. In rows 0 to 53 that column is empty, so the path there
         ' has nothing between the folder and ".jpg".
         Try
-            pctStandard.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub2) & ".jpg")
+            pctStandard.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub2) & ".jpg")
         Catch ex As Exception
             ' A failure here is silent. The standard image from the previous draw is disposed and
             ' the box emptied, so an old standard mark never sits beside a new year's marks. The
@@ -152,13 +152,13 @@ Partial Public Class frmEDIN
             ' column 4. For row 148 this gives "EDI1852", and for row 84 it gives "EDI1789I". So
             ' each row needs its own letter file, even where rows share a letter in column 4.
             fname = "EDI" & EDIarray(rndvalue, 0)
-            pctLetter.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & fname & ".jpg")
+            pctLetter.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & fname & ".jpg")
         Catch ex As Exception
             ' As with the town image, the failure is reported and the letter box keeps its
             ' previous image. fname still holds the name just tried, so the message shows which
             ' file was attempted.
             Msga = "There was an error with image file!"
-            Msgb = CurDir()
+            Msgb = AppDomain.CurrentDomain.BaseDirectory
             Msgc = "\Data\EDIN\"
             Msg = Msga + Msgb + Msgc + fname
             MsgBox(Msg, , "error")
@@ -168,7 +168,7 @@ Partial Public Class frmEDIN
         ' path has nothing before ".jpg", and if no such file loads, the catch below clears the
         ' box.
         Try
-            pctDuty.Image = Image.FromFile(CurDir() & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub3) & ".jpg")
+            pctDuty.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub3) & ".jpg")
         Catch ex As Exception
             ' Same silent clearing as for the standard box: if the load fails, the previous duty
             ' image is disposed and the box left empty.

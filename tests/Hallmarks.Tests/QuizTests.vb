@@ -64,6 +64,8 @@ Public Class QuizTests
 
     <Fact>
     Public Sub ShowMarksOpensAChartViewerWhoseEveryRangeShowsItsChart()
+        ' Another current directory: the quiz and its charts still load from the program's folder.
+        Directory.SetCurrentDirectory(Path.GetTempPath())
         For Each make In Quizzes
             Dim f As Form = Open(make)
             CType(Ctl(f, "btnShowMarks"), Button).PerformClick()
@@ -81,17 +83,18 @@ Public Class QuizTests
 
     <Fact>
     Public Sub MissingPictureNamesTheFile()
-        Dim empty As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(empty)
-        Directory.SetCurrentDirectory(empty)
-        Dim letters As String() = {"BGHM\BGM", "EDIN\EDI", "LOND\LON", "SHFD\SHF"}
-        For i As Integer = 0 To 3
-            Dim make As Func(Of Form) = Quizzes(i), letter As String = letters(i)
-            Dim texts As List(Of String) = Messages(Sub() make())
-            Assert.Contains(texts, Function(t) Regex.IsMatch(t, "^There was an error with image file!" & Regex.Escape(empty & "\Data\" & letter) & "\d{4}"))
-        Next
-        Directory.SetCurrentDirectory(ExeDir)
-        Directory.Delete(empty)
+        Dim data As String = Path.Combine(ExeDir, "Data")
+        Directory.Move(data, data & ".away")
+        Try
+            Dim letters As String() = {"BGHM\BGM", "EDIN\EDI", "LOND\LON", "SHFD\SHF"}
+            For i As Integer = 0 To 3
+                Dim make As Func(Of Form) = Quizzes(i), letter As String = letters(i)
+                Dim texts As List(Of String) = Messages(Sub() make())
+                Assert.Contains(texts, Function(t) Regex.IsMatch(t, "^There was an error with image file!" & Regex.Escape(ExeDir & "\Data\" & letter) & "\d{4}"))
+            Next
+        Finally
+            Directory.Move(data & ".away", data)
+        End Try
     End Sub
 
     <Fact>
