@@ -364,10 +364,10 @@ Inherits System.Windows.Forms.Form
         ' declares no return type and has no Return, so it yields Nothing, and both callers ignore
         ' the result.
         Randomize()
-        ' Rnd returns a value from 0 up to but not including 1, so the expression runs from 1 up
-        ' to but not including 227, and Int truncates it to a whole number from 1 to 226. For
-        ' example, Rnd 0.5 gives 113 + 1 = 114, which is row 114: year 1887, letter N.
-        rndvalue = CInt(Int((226 * Rnd()) + 1))
+        ' Rnd returns a value from 0 up to but not including 1, so the expression runs from 0 up
+        ' to but not including 227, and Int truncates it to a whole number from 0 to 226, every
+        ' filled row. For example, Rnd 0.5 gives 113.5, which is row 113: year 1886, letter M.
+        rndvalue = CInt(Int(227 * Rnd()))
 
         'get county crest or insignia image
         Try

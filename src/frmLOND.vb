@@ -101,11 +101,11 @@ Public Class frmLOND
         ' reseeds Rnd from the system timer on every call. Each load sits in its own Try, so a
         ' missing file for one mark does not stop the others from loading.
         Randomize()
-        ' Rnd returns a value from 0 up to but not including 1, so 323 * Rnd() + 1 lies in [1,
-        ' 324) and Int cuts it to a row from 1 through 323. For example, Rnd() = 0.5 gives
-        ' Int(162.5) = 162, the 1838 row. Rnd() = 0.9999 gives Int(323.97) = 323, the 1999 row.
-        ' Rnd() = 0 gives row 1, the 1679 row.
-        rndvalue = Int((323 * Rnd()) + 1)
+        ' Rnd returns a value from 0 up to but not including 1, so 324 * Rnd() lies in [0,
+        ' 324) and Int cuts it to a row from 0 through 323. For example, Rnd() = 0.5 gives
+        ' Int(162) = 162, the 1838 row. Rnd() = 0.9999 gives Int(323.97) = 323, the 1999 row.
+        ' Rnd() = 0 gives row 0, the 1678 row.
+        rndvalue = Int(324 * Rnd())
         Try
             ' Town mark path: the folder holding the executable, then \Data\LOND\, then the
             ' column 1 name, then .jpg. For row 162 that is ...\Data\LOND\LONC1838.jpg, whatever
@@ -196,9 +196,8 @@ Public Class frmLOND
 
         'london 1678-1699
         LONarray(0, 0) = "1678" : LONarray(0, 1) = "LONC1678" : LONarray(0, 2) = "LONS1678" : LONarray(0, 3) = "" : LONarray(0, 4) = "A"
-        ' Each row is written as five assignments joined by colons. Row 0 above holds 1678, but
-        ' the draw in ShowMarks starts at row 1, so 1679 is the earliest year the quiz shows. Up
-        ' to row 19, the row index equals the year minus 1678.
+        ' Each row is written as five assignments joined by colons. Row 0 above holds 1678, the
+        ' earliest year the quiz shows. Up to row 19, the row index equals the year minus 1678.
         LONarray(1, 0) = "1679" : LONarray(1, 1) = "LONC1679" : LONarray(1, 2) = "LONS1679" : LONarray(1, 3) = "" : LONarray(1, 4) = "B"
         LONarray(2, 0) = "1680" : LONarray(2, 1) = "LONC1679" : LONarray(2, 2) = "LONS1679" : LONarray(2, 3) = "" : LONarray(2, 4) = "C"
         LONarray(3, 0) = "1681" : LONarray(3, 1) = "LONC1679" : LONarray(3, 2) = "LONS1679" : LONarray(3, 3) = "" : LONarray(3, 4) = "D"

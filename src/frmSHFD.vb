@@ -100,10 +100,10 @@ Public Class frmSHFD
         '                   Shows Pictures on front screen
 
         Randomize()
-        ' Rnd returns a value from 0 up to but not including 1. Multiplying by 226, adding 1 and
-        ' truncating gives a row from 1 to 226, the last filled row. For example, Rnd() = 0.5
-        ' gives Int(113 + 1) = 114, which is the 1887 row.
-        rndvalue = CInt(Int((226 * Rnd()) + 1))
+        ' Rnd returns a value from 0 up to but not including 1. Multiplying by 227 and
+        ' truncating gives a row from 0 to 226, the last filled row. For example, Rnd() = 0.5
+        ' gives Int(113.5) = 113, which is the 1886 row.
+        rndvalue = CInt(Int(227 * Rnd()))
 
         'CityMark
         Try

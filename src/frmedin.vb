@@ -106,11 +106,11 @@ Partial Public Class frmEDIN
         ' Reseeds the generator from the system timer on every call, so each draw starts from a
         ' fresh seed rather than continuing one fixed sequence.
         Randomize()
-        ' Rnd returns a value from 0 up to but not including 1, so 295 * Rnd() + 1 lies from 1 up
-        ' to just below 296, and Int truncates it to a row from 1 to 295. For example, Rnd() = 0.5
-        ' gives 147.5 + 1 = 148.5, which becomes row 148, year "1852". Adding rows to the table
-        ' means raising 295 here, while staying within EDIarray's upper bound of 300.
-        rndvalue = Int((295) * Rnd() + 1)
+        ' Rnd returns a value from 0 up to but not including 1, so 296 * Rnd() lies from 0 up
+        ' to just below 296, and Int truncates it to a row from 0 to 295. For example, Rnd() = 0.5
+        ' gives 148, which is row 148, year "1852". Adding rows to the table
+        ' means raising 296 here, while staying within EDIarray's upper bound of 300.
+        rndvalue = Int((296) * Rnd())
    
 
         ' Town image: the file name is column 1 followed by ".jpg". The path starts from
