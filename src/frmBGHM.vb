@@ -358,6 +358,8 @@ Inherits System.Windows.Forms.Form
     'get another random number and show marks
 
     Public Function ShowMarks()
+        ' The image each box showed before; it is disposed once the new one has loaded.
+        Dim old As Image
         ' Picks a random row and loads its four images from the Data\BGHM folder beside the
         ' program. Each load sits in its own Try, so one missing file does not stop the others.
         ' Randomize with no argument reseeds Rnd from the system timer on every call. The Function
@@ -374,7 +376,9 @@ Inherits System.Windows.Forms.Form
             ' The path starts from the application's base directory, the folder of the program
             ' file, so images resolve there whatever the process's current directory is.
             ' Image.FromFile keeps the file open for as long as the image object lives.
+            old = pctCity.Image
             pctCity.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub1) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
 
         Catch ex As Exception
             ' On failure the message joins the fixed text, the program folder, the subfolder
@@ -392,7 +396,9 @@ Inherits System.Windows.Forms.Form
         Try
             ' Same pattern as the image above, but reads column 2 through BGMsub2 and shows the
             ' result in the second picture box.
+            old = pctStandard.Image
             pctStandard.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub2) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
 
         Catch ex As Exception
             Msga = "There was an error with image file!"
@@ -413,7 +419,9 @@ Inherits System.Windows.Forms.Form
 
             ' A failure here shows fname, which already holds the assembled name because it was
             ' set on the line above before the load was attempted.
+            old = pctLetter.Image
             pctLetter.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/" & fname & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
 
         Catch ex As Exception 'error condition
             Msga = "There was an error with image file!"
@@ -428,7 +436,9 @@ Inherits System.Windows.Forms.Form
             ' Column 3 may be empty. Any exception from this load is treated as "no duty mark"
             ' rather than reported, so a genuinely missing duty file is also silently shown as
             ' blank.
+            old = pctDuty.Image
             pctDuty.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/BGHM/" & BGMarray(rndvalue, BGMsub3) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
 
         Catch ex As Exception
             'do nothing in this case since some marks do not have duty marks

@@ -77,12 +77,16 @@ Public Class frmFileTest
     ''' the PictureBoxes.
     ''' </summary>
     Function ShowMarks()
+        ' The image each box showed before; it is disposed once the new one has loaded.
+        Dim old As Image
         Try
             ' The path is the Program Files folder of the running machine, then the fixed data
             ' subfolder, then the row's column 1 name, then .jpg. For row 0 that is <Program
             ' Files>\vp\Hallmarks\Data\SHFD\SHFS1773.jpg. If FromFile throws, the assignment never
             ' happens, so pctCity keeps whatever image it showed for an earlier row.
+            old = pctCity.Image
             pctCity.Image = System.Drawing.Image.FromFile(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) + "/vp/Hallmarks/Data/SHFD/" & SHFarray(rndvalue, SHFsub1) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' The message is built from the folder and the column 1 name, so the user can tell
             ' which file failed. The name is shown without the .jpg extension that was actually
@@ -102,7 +106,9 @@ Public Class frmFileTest
         Try
             ' This is the same pattern as the town picture, but it reads column 2. Row 0 loads
             ' SHFC1773.jpg into pctStandard. On failure the box again keeps its previous picture.
+            old = pctStandard.Image
             pctStandard.Image = System.Drawing.Image.FromFile(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) + "/vp/Hallmarks/Data/SHFD/" & SHFarray(rndvalue, SHFsub2) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             Msga = "There was an error with image file!"
             Msgb = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles)
@@ -122,7 +128,9 @@ Public Class frmFileTest
             ' This uses the same folder as the other three loads. Only the file name part differs,
             ' so moving the data folder means changing all four path expressions and the three
             ' message builders.
+            old = pctLetter.Image
             pctLetter.Image = System.Drawing.Image.FromFile(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) + "/vp/Hallmarks/Data/SHFD/" & fname & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             Msga = "There was an error with image file!"
             Msgb = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles)
@@ -137,7 +145,9 @@ Public Class frmFileTest
             ' Column 3 names the duty picture. Rows 0 to 10 and rows 118 to 226 hold no name
             ' there, so for those rows the path ends in \SHFD\.jpg. Other rows load names such as
             ' SHFD1784.jpg.
+            old = pctDuty.Image
             pctDuty.Image = System.Drawing.Image.FromFile(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) + "/vp/Hallmarks/Data/SHFD/" & SHFarray(rndvalue, SHFsub3) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' Unlike the other three catches, this one shows no message. It disposes the current
             ' duty image and clears the box instead. That way a row whose duty load fails does not

@@ -96,6 +96,8 @@ Public Class frmLOND
     'events-------------------------------------------------------
 
     Public Function ShowMarks()
+        ' The image each box showed before; it is disposed once the new one has loaded.
+        Dim old As Image
 
         ' Picks a random row and loads its four mark images into the picture boxes. Randomize
         ' reseeds Rnd from the system timer on every call. Each load sits in its own Try, so a
@@ -110,7 +112,9 @@ Public Class frmLOND
             ' Town mark path: the folder holding the executable, then \Data\LOND\, then the
             ' column 1 name, then .jpg. For row 162 that is ...\Data\LOND\LONC1838.jpg, whatever
             ' the process's working directory is.
+            old = pctCity.Image
             pctCity.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/LOND/" & LONarray(rndvalue, LONsub1) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' When the load throws, pctCity is not assigned and keeps whatever image it held from
             ' the previous draw. The message joins the fixed text, the program folder, the
@@ -128,7 +132,9 @@ Public Class frmLOND
             ' Standard mark from column 2, built the same way. Row 44 loads LONS1721.jpg while its
             ' town mark is LONC1720, because columns 1 and 2 switch to new names in different
             ' rows.
+            old = pctStandard.Image
             pctStandard.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/LOND/" & LONarray(rndvalue, LONsub2) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' Same report as for the town mark, naming the column 2 base name; pctStandard keeps
             ' its earlier image on failure.
@@ -147,7 +153,9 @@ Public Class frmLOND
             ' which share files. Rows 62 and 63 share year 1739 and letter D, so both load
             ' LON1739D.
             fname = "LON" & LONarray(rndvalue, 0) & LONarray(rndvalue, LONsub4)
+            old = pctLetter.Image
             pctLetter.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/LOND/" & fname & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' fname is set inside the Try before the load, so it still holds the attempted name
             ' when Image.FromFile throws.
@@ -162,7 +170,9 @@ Public Class frmLOND
             ' Duty mark from column 3. Rows 0 to 19 and 215 to 323 have an empty column 3, so
             ' their path ends in \Data\LOND\.jpg. Rows 20 to 107 name NODUTY. Rows 108 to 214 name
             ' LOND1784, LOND1786, LOND1822, LOND1834 or LOND1838.
+            old = pctDuty.Image
             pctDuty.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/LOND/" & LONarray(rndvalue, LONsub3) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' Unlike the other three marks, a failed duty load shows no message. The old image is
             ' disposed, releasing the file Image.FromFile held open, and the box is emptied. A row

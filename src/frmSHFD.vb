@@ -96,6 +96,8 @@ Public Class frmSHFD
     ''' missing file does not stop the others from loading.
     ''' </summary>
     Public Function ShowMarks()
+        ' The image each box showed before; it is disposed once the new one has loaded.
+        Dim old As Image
 
         '                   Shows Pictures on front screen
 
@@ -111,7 +113,9 @@ Public Class frmSHFD
             ' from the base directory, the folder of the program file, whatever the process's
             ' working directory is. For the 1887 row the name is SHFC1834, giving
             ' "\Data\SHFD\SHFC1834.jpg".
+            old = pctCity.Image
             pctCity.Image = FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/" & SHFarray(rndvalue, SHFsub1) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' The error text is the message, the program folder, the folder and the base name
             ' joined end to end, without ".jpg". It is shown in a box titled "error", and then the
@@ -128,7 +132,9 @@ Public Class frmSHFD
         Try
             ' Same load as the city picture, but it reads column 2 of the chosen row and puts the
             ' image in pctStandard.
+            old = pctStandard.Image
             pctStandard.Image = FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/" & SHFarray(rndvalue, SHFsub2) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             Msga = "There was an error with image file!"
             Msgb = AppDomain.CurrentDomain.BaseDirectory
@@ -144,7 +150,9 @@ Public Class frmSHFD
             ' The letter image name is built from the year rather than taken from column 4. For
             ' example, row 114 has the year "1887", so the file is "SHF1887.jpg".
             fname = "SHF" & SHFarray(rndvalue, 0)
+            old = pctLetter.Image
             pctLetter.Image = FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/" & fname & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             Msga = "There was an error with image file!"
             Msgb = AppDomain.CurrentDomain.BaseDirectory
@@ -161,7 +169,9 @@ Public Class frmSHFD
         Try
             ' Duty picture from column 3. Rows from 1891 on have an empty entry, so the path is
             ' only the folder followed by ".jpg".
+            old = pctDuty.Image
             pctDuty.Image = FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/" & SHFarray(rndvalue, SHFsub3) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' On a failed load, any duty picture left over from the previous question is disposed
             ' and cleared so that it is not shown with the new marks. Unlike the other three

@@ -103,6 +103,8 @@ Partial Public Class frmEDIN
     ''' return value is ever set.
     ''' </summary>
     Function ShowMarks() As Object
+        ' The image each box showed before; it is disposed once the new one has loaded.
+        Dim old As Image
         ' Reseeds the generator from the system timer on every call, so each draw starts from a
         ' fresh seed rather than continuing one fixed sequence.
         Randomize()
@@ -119,7 +121,9 @@ Partial Public Class frmEDIN
         Try
             ' Image.FromFile keeps the file open for as long as the returned Image exists, so an
             ' image on screen cannot be replaced or deleted on disk until that Image is released.
+            old = pctCity.Image
             pctCity.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub1) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' On failure the message joins this text, the program folder, the folder and the
             ' column 1 name, with no space after the "!" and without the ".jpg" extension. The
@@ -134,7 +138,9 @@ Partial Public Class frmEDIN
         ' Standard image from column 2. In rows 0 to 53 that column is empty, so the path there
         ' has nothing between the folder and ".jpg".
         Try
+            old = pctStandard.Image
             pctStandard.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub2) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' A failure here is silent. The standard image from the previous draw is disposed and
             ' the box emptied, so an old standard mark never sits beside a new year's marks. The
@@ -152,7 +158,9 @@ Partial Public Class frmEDIN
             ' column 4. For row 148 this gives "EDI1852", and for row 84 it gives "EDI1789I". So
             ' each row needs its own letter file, even where rows share a letter in column 4.
             fname = "EDI" & EDIarray(rndvalue, 0)
+            old = pctLetter.Image
             pctLetter.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & fname & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' As with the town image, the failure is reported and the letter box keeps its
             ' previous image. fname still holds the name just tried, so the message shows which
@@ -168,7 +176,9 @@ Partial Public Class frmEDIN
         ' path has nothing before ".jpg", and if no such file loads, the catch below clears the
         ' box.
         Try
+            old = pctDuty.Image
             pctDuty.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & EDIarray(rndvalue, EDIsub3) & ".jpg")
+            If Not old Is Nothing Then old.Dispose()
         Catch ex As Exception
             ' Same silent clearing as for the standard box: if the load fails, the previous duty
             ' image is disposed and the box left empty.
