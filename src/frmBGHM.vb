@@ -358,13 +358,13 @@ Inherits System.Windows.Forms.Form
     'get another random number and show marks
 
     Public Function ShowMarks()
-        ' The image each box showed before; it is disposed once the new one has loaded.
-        Dim old As Image
         ' Picks a random row and loads its four images from the Data\BGHM folder beside the
         ' program. Each load sits in its own Try, so one missing file does not stop the others.
         ' Randomize with no argument reseeds Rnd from the system timer on every call. The Function
         ' declares no return type and has no Return, so it yields Nothing, and both callers ignore
         ' the result.
+        ' The image each box showed before; it is disposed once the new one has loaded.
+        Dim old As Image
         Randomize()
         ' Rnd returns a value from 0 up to but not including 1, so the expression runs from 0 up
         ' to but not including 227, and Int truncates it to a whole number from 0 to 226, every

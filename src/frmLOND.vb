@@ -96,12 +96,12 @@ Public Class frmLOND
     'events-------------------------------------------------------
 
     Public Function ShowMarks()
-        ' The image each box showed before; it is disposed once the new one has loaded.
-        Dim old As Image
 
         ' Picks a random row and loads its four mark images into the picture boxes. Randomize
         ' reseeds Rnd from the system timer on every call. Each load sits in its own Try, so a
         ' missing file for one mark does not stop the others from loading.
+        ' The image each box showed before; it is disposed once the new one has loaded.
+        Dim old As Image
         Randomize()
         ' Rnd returns a value from 0 up to but not including 1, so 324 * Rnd() lies in [0,
         ' 324) and Int cuts it to a row from 0 through 323. For example, Rnd() = 0.5 gives

@@ -499,9 +499,8 @@ Public Class frmSHFD
     ''' <summary>
     ''' Grades an answer when txtYear passes validation after losing focus, once for each set of
     ''' marks: while txtScore shows its verdict, leaving the box again changes nothing. The
-    ''' comparison is an exact text match against column 0. Extra
-    ''' spaces or the "What Year" prompt count as wrong, and MaxLength 4 in the designer limits what
-    ''' can be typed.
+    ''' comparison is an exact text match against column 0. Extra spaces or the "What Year" prompt
+    ''' count as wrong, and MaxLength 4 in the designer limits what can be typed.
     ''' </summary>
     Private Sub txtYear_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtYear.Validated
         If txtScore.Text <> "" Then Exit Sub
