@@ -6,7 +6,7 @@
 ''' </summary>
 Public Class frmFileTest
 
-    Shared SHFDax As Integer
+    Shared SHFmax As Integer
     ''' <summary>
     ''' The date-letter table, 351 rows by 5 columns, because Visual Basic array bounds are
     ''' inclusive (0 to 350 and 0 to 4). The constructor fills rows 0 to 226, and the rest stay
@@ -17,7 +17,7 @@ Public Class frmFileTest
     Shared SHFarray(350, 4) As String
     Shared myPath As String = "C:\Documents and Settings\Evvotro\My Documents\vp\Hallmarks\Data\SHFD\"
     Shared Elements(4) As String
-    Shared SHFDainsub As Integer = 0
+    Shared SHFmainsub As Integer = 0
     Shared SHFsub0 As Integer = 0
     ''' <summary>
     ''' SHFsub1, SHFsub2 and SHFsub3 are the column indexes ShowMarks reads for pctCity, pctStandard
