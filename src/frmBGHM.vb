@@ -456,10 +456,10 @@ Inherits System.Windows.Forms.Form
     End Function
 
     ''' <summary>
-    ''' Handles btnShowMarks despite its name. Each click creates and shows a new non-modal
-    ''' frmBGHM_marks, so several of those windows can be open at the same time.
+    ''' Each click on btnShowMarks creates and shows a new non-modal frmBGHM_marks, so several of
+    ''' those windows can be open at the same time.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowMarks.Click
+    Private Sub btnShowMarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowMarks.Click
         'open form to view record of marks shown
         Dim f As New frmBGHM_marks
         f.Show()

@@ -625,7 +625,7 @@ Public Class frmLOND
     ''' this form stays usable and repeated clicks open further windows. The local variable named
     ''' like the type holds the only reference kept here.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowMarks.Click
+    Private Sub btnShowMarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowMarks.Click
 
         Dim frmLOND_marks As New frmLOND_marks
         frmLOND_marks.Show()

@@ -474,7 +474,7 @@ Public Class frmSHFD
     ''' Opens a new frmSHFD_marks window each time the Show Marks button is clicked. Show does not
     ''' block, so the quiz form stays usable while that window is open.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowMarks.Click
+    Private Sub btnShowMarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowMarks.Click
         Dim frmSHFD_marks As frmSHFD_marks = New frmSHFD_marks
         frmSHFD_marks.Show()
     End Sub

@@ -529,10 +529,10 @@ Partial Public Class frmEDIN
     ''' Each click opens a separate, non-modal frmEDIN_marks window. No reference to it is kept, so
     ''' several can be open at once and this form never closes them.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowMarks.Click
+    Private Sub btnShowMarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowMarks.Click
 
-        Dim frmLondoni_marks As New frmEDIN_marks
-        frmLondoni_marks.Show()
+        Dim f As New frmEDIN_marks
+        f.Show()
 
     End Sub
 
