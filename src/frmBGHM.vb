@@ -271,8 +271,8 @@ Inherits System.Windows.Forms.Form
         BGMarray(223, 0) = "1996" : BGMarray(223, 1) = "BGMC1975" : BGMarray(223, 2) = "BGMS1975" : BGMarray(223, 3) = "" : BGMarray(223, 4) = "W"
         BGMarray(224, 0) = "1997" : BGMarray(224, 1) = "BGMC1975" : BGMarray(224, 2) = "BGMS1975" : BGMarray(224, 3) = "" : BGMarray(224, 4) = "X"
         BGMarray(225, 0) = "1998" : BGMarray(225, 1) = "BGMC1975" : BGMarray(225, 2) = "BGMS1975" : BGMarray(225, 3) = "" : BGMarray(225, 4) = "Y"
-        ' Row 226 (1999) is the last filled row and matches the upper bound of the random pick in
-        ' ShowMarks. Rows 227 to 300 of BGMarray stay Nothing, so the 226 in that formula has to
+        ' Row 226 (1999) is the last filled row and the highest row the random pick in ShowMarks
+        ' can draw. Rows 227 to 300 of BGMarray stay Nothing, so the 227 in that formula has to
         ' be raised if rows are appended here.
         BGMarray(226, 0) = "1999" : BGMarray(226, 1) = "BGMC1975" : BGMarray(226, 2) = "BGMS1975" : BGMarray(226, 3) = "" : BGMarray(226, 4) = "Z"
 

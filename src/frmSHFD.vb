@@ -459,7 +459,7 @@ Public Class frmSHFD
         SHFarray(224, 0) = "1997" : SHFarray(224, 1) = "SHFC1975" : SHFarray(224, 2) = "SHFS1975" : SHFarray(224, 3) = "" : SHFarray(224, 4) = "X"
         SHFarray(225, 0) = "1998" : SHFarray(225, 1) = "SHFC1975" : SHFarray(225, 2) = "SHFS1975" : SHFarray(225, 3) = "" : SHFarray(225, 4) = "Y"
         ' Row 226 is the last filled row. The random range in ShowMarks stops at 226, so adding a
-        ' year means adding a row here and raising the 226 in ShowMarks to match.
+        ' year means adding a row here and raising the 227 in ShowMarks to match.
         SHFarray(226, 0) = "1999" : SHFarray(226, 1) = "SHFC1975" : SHFarray(226, 2) = "SHFS1975" : SHFarray(226, 3) = "" : SHFarray(226, 4) = "Z"
 
         ' Shows the first set of marks so that a question is on screen as soon as the form opens.

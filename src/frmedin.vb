@@ -516,7 +516,7 @@ Partial Public Class frmEDIN
         EDIarray(293, 0) = "1997" : EDIarray(293, 1) = "EDIC1975" : EDIarray(293, 2) = "EDIS1975" : EDIarray(293, 3) = "" : EDIarray(293, 4) = "X"
         EDIarray(294, 0) = "1998" : EDIarray(294, 1) = "EDIC1975" : EDIarray(294, 2) = "EDIS1975" : EDIarray(294, 3) = "" : EDIarray(294, 4) = "Y"
         ' Highest row filled and highest row ShowMarks can draw: 1704 + 295 = 1999. Any row added
-        ' after it needs the 295 in ShowMarks raised to match, or it will never be shown.
+        ' after it needs the 296 in ShowMarks raised to match, or it will never be shown.
         EDIarray(295, 0) = "1999" : EDIarray(295, 1) = "EDIC1975" : EDIarray(295, 2) = "EDIS1975" : EDIarray(295, 3) = "" : EDIarray(295, 4) = "Z"
 
         ' The first set of marks is loaded while the form is still being constructed. Any
