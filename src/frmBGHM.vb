@@ -415,7 +415,7 @@ Inherits System.Windows.Forms.Form
             ' column 0 and the letter in column 4. Row 114, for instance, gives BGM1887N and loads
             ' BGM1887N.jpg. Each year therefore needs its own letter image file, even where
             ' letters repeat.
-            fname = "BGM" & BGMarray(rndvalue, 0) & BGMarray(rndvalue, BGMsub4)
+            fname = "BGM" & BGMarray(rndvalue, BGMsub0) & BGMarray(rndvalue, BGMsub4)
 
             ' A failure here shows fname, which already holds the assembled name because it was
             ' set on the line above before the load was attempted.
@@ -486,7 +486,7 @@ Inherits System.Windows.Forms.Form
         If Me.txtScore.Text <> "" Then Exit Sub
         ' make sure that entry is valid.... just testing right now
 
-        If Me.txtYear.Text = BGMarray(rndvalue, 0) Then
+        If Me.txtYear.Text = BGMarray(rndvalue, BGMsub0) Then
             ' Correct branch: shows "Correct" in txtScore, records the result for the history row
             ' and adds one to the right total.
             Me.txtScore.Text = "Correct"
@@ -495,7 +495,7 @@ Inherits System.Windows.Forms.Form
         Else
             ' Wrong branch: shows "Incorrect" followed by the expected year from column 0, so the
             ' user sees the answer before moving on.
-            Me.txtScore.Text = "Incorrect " & BGMarray(rndvalue, 0)
+            Me.txtScore.Text = "Incorrect " & BGMarray(rndvalue, BGMsub0)
             rightwrong = "Incorrect"
             quizwrong = quizwrong + 1
         End If
@@ -516,11 +516,11 @@ Inherits System.Windows.Forms.Form
         If Quizcounter < 200 Then
             ' The Quizcounter < 200 guard keeps the row index within 0 to 199. After 200 answers
             ' the totals and the percentage keep growing, but no further history rows are stored.
-            Quizarray(Quizcounter, 0) = BGMarray(rndvalue, 0)
-            Quizarray(Quizcounter, 1) = BGMarray(rndvalue, 1)
-            Quizarray(Quizcounter, 2) = BGMarray(rndvalue, 2)
-            Quizarray(Quizcounter, 3) = BGMarray(rndvalue, 3)
-            Quizarray(Quizcounter, 4) = BGMarray(rndvalue, 4)
+            Quizarray(Quizcounter, 0) = BGMarray(rndvalue, BGMsub0)
+            Quizarray(Quizcounter, 1) = BGMarray(rndvalue, BGMsub1)
+            Quizarray(Quizcounter, 2) = BGMarray(rndvalue, BGMsub2)
+            Quizarray(Quizcounter, 3) = BGMarray(rndvalue, BGMsub3)
+            Quizarray(Quizcounter, 4) = BGMarray(rndvalue, BGMsub4)
             Quizarray(Quizcounter, 5) = rightwrong
         End If
 

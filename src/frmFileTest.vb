@@ -124,7 +124,7 @@ Public Class frmFileTest
             ' The letter picture is named from the year in column 0 with SHF put in front. Row 0
             ' gives SHF1773, so the file tried is SHF1773.jpg, and row 226 gives SHF1999.jpg. Each
             ' row has a different year, so all 227 rows need their own letter file.
-            fname = "SHF" & SHFarray(rndvalue, 0)
+            fname = "SHF" & SHFarray(rndvalue, SHFsub0)
             ' This uses the same folder as the other three loads. Only the file name part differs,
             ' so moving the data folder means changing all four path expressions and the three
             ' message builders.

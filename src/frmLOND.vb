@@ -152,7 +152,7 @@ Public Class frmLOND
             ' Each row therefore needs its own letter image, unlike the town and standard marks,
             ' which share files. Rows 62 and 63 share year 1739 and letter D, so both load
             ' LON1739D.
-            fname = "LON" & LONarray(rndvalue, 0) & LONarray(rndvalue, LONsub4)
+            fname = "LON" & LONarray(rndvalue, LONsub0) & LONarray(rndvalue, LONsub4)
             old = pctLetter.Image
             pctLetter.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/LOND/" & fname & ".jpg")
             If Not old Is Nothing Then old.Dispose()
@@ -662,7 +662,7 @@ Public Class frmLOND
         ' correct, while "84" or "1785" is not. The prompt "What Year" set by btnNext cannot equal
         ' a year, so leaving the box unchanged counts as wrong. Rows with a repeated year (19 and
         ' 20, 62 and 63) share one correct answer.
-        If txtYear.Text = LONarray(rndvalue, 0) Then
+        If txtYear.Text = LONarray(rndvalue, LONsub0) Then
             ' txtScore shows the verdict to the user, and rightwrong keeps the same word for
             ' column 5 of Quizarray.
             txtScore.Text = "Correct"
@@ -671,7 +671,7 @@ Public Class frmLOND
         Else
             ' The wrong-answer text adds the correct year from column 0; for row 108 it reads
             ' "Incorrect 1784".
-            txtScore.Text = "Incorrect " & LONarray(rndvalue, 0)
+            txtScore.Text = "Incorrect " & LONarray(rndvalue, LONsub0)
             rightwrong = "Incorrect"
             quizwrong += 1
         End If
@@ -694,13 +694,13 @@ Public Class frmLOND
         ' scored, later answers still update the totals on screen but are not recorded.
         If Quizcounter < 200 Then
             'Quizarray(year,type,standard,duty,letter,correct/incorrect)
-            Quizarray(Quizcounter, 0) = LONarray(rndvalue, 0)
+            Quizarray(Quizcounter, 0) = LONarray(rndvalue, LONsub0)
             ' Copies the row as it stands in LONarray, so the record holds the stored image names
             ' and the letter, not the built letter file name.
-            Quizarray(Quizcounter, 1) = LONarray(rndvalue, 1)
-            Quizarray(Quizcounter, 2) = LONarray(rndvalue, 2)
-            Quizarray(Quizcounter, 3) = LONarray(rndvalue, 3)
-            Quizarray(Quizcounter, 4) = LONarray(rndvalue, 4)
+            Quizarray(Quizcounter, 1) = LONarray(rndvalue, LONsub1)
+            Quizarray(Quizcounter, 2) = LONarray(rndvalue, LONsub2)
+            Quizarray(Quizcounter, 3) = LONarray(rndvalue, LONsub3)
+            Quizarray(Quizcounter, 4) = LONarray(rndvalue, LONsub4)
             ' Column 5 takes rightwrong from the branch above, so the verdict must be set before
             ' this copy.
             Quizarray(Quizcounter, 5) = rightwrong

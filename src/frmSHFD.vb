@@ -149,7 +149,7 @@ Public Class frmSHFD
         Try
             ' The letter image name is built from the year rather than taken from column 4. For
             ' example, row 114 has the year "1887", so the file is "SHF1887.jpg".
-            fname = "SHF" & SHFarray(rndvalue, 0)
+            fname = "SHF" & SHFarray(rndvalue, SHFsub0)
             old = pctLetter.Image
             pctLetter.Image = FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/SHFD/" & fname & ".jpg")
             If Not old Is Nothing Then old.Dispose()
@@ -507,14 +507,14 @@ Public Class frmSHFD
 
         ' Compares the typed text with the year string of the row on screen; no number conversion
         ' is done.
-        If txtYear.Text = SHFarray(rndvalue, 0) Then
+        If txtYear.Text = SHFarray(rndvalue, SHFsub0) Then
             txtScore.Text = "Correct"
             rightwrong = "Correct"
             quizright = quizright + 1
         Else
             ' On a wrong answer the score box also shows the correct year, for example "Incorrect
             ' 1887".
-            txtScore.Text = "Incorrect " & SHFarray(rndvalue, 0)
+            txtScore.Text = "Incorrect " & SHFarray(rndvalue, SHFsub0)
             rightwrong = "Incorrect"
             quizwrong = quizwrong + 1
         End If
@@ -536,11 +536,11 @@ Public Class frmSHFD
 
             ' Copies all five columns of the graded row into the log at position Quizcounter,
             ' before the counter moves on.
-            Quizarray(Quizcounter, 0) = SHFarray(rndvalue, 0)
-            Quizarray(Quizcounter, 1) = SHFarray(rndvalue, 1)
-            Quizarray(Quizcounter, 2) = SHFarray(rndvalue, 2)
-            Quizarray(Quizcounter, 3) = SHFarray(rndvalue, 3)
-            Quizarray(Quizcounter, 4) = SHFarray(rndvalue, 4)
+            Quizarray(Quizcounter, 0) = SHFarray(rndvalue, SHFsub0)
+            Quizarray(Quizcounter, 1) = SHFarray(rndvalue, SHFsub1)
+            Quizarray(Quizcounter, 2) = SHFarray(rndvalue, SHFsub2)
+            Quizarray(Quizcounter, 3) = SHFarray(rndvalue, SHFsub3)
+            Quizarray(Quizcounter, 4) = SHFarray(rndvalue, SHFsub4)
             ' Column 5 stores rightwrong, which is set in the If block above, so the log records
             ' the result of this answer.
             Quizarray(Quizcounter, 5) = rightwrong

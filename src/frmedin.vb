@@ -24,8 +24,7 @@ Partial Public Class frmEDIN
     ''' <summary>
     ''' Column indexes into EDIarray for year, town, standard, duty and letter. ShowMarks and
     ''' txtYear_Validated read the table through these fields, so changing a value here changes the
-    ''' column every reader uses. The letter image in ShowMarks is the exception: it reads column 0
-    ''' through a literal 0 rather than EDIsub0.
+    ''' column every reader uses.
     ''' </summary>
     Shared EDIsub0 As Integer = 0
     Shared EDIsub1 As Integer = 1
@@ -157,7 +156,7 @@ Partial Public Class frmEDIN
             ' The letter image name is "EDI" plus the year text from column 0, not the letter in
             ' column 4. For row 148 this gives "EDI1852", and for row 84 it gives "EDI1789I". So
             ' each row needs its own letter file, even where rows share a letter in column 4.
-            fname = "EDI" & EDIarray(rndvalue, 0)
+            fname = "EDI" & EDIarray(rndvalue, EDIsub0)
             old = pctLetter.Image
             pctLetter.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "/Data/EDIN/" & fname & ".jpg")
             If Not old Is Nothing Then old.Dispose()
