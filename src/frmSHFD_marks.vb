@@ -1,4 +1,3 @@
-Imports vb = Microsoft.VisualBasic
 ''' <summary>
 ''' Shows one scanned date-letter chart at a time. Each of the eight items under Select Range
 ''' handles its own Click by releasing the image the picture box holds, then loading a fixed JPEG
